@@ -1,0 +1,56 @@
+Partial Class frmTableOrder
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents btM10 As System.Windows.Forms.Button
+    Friend WithEvents btM01 As System.Windows.Forms.Button
+    Friend WithEvents btM02 As System.Windows.Forms.Button
+    Friend WithEvents btM15 As System.Windows.Forms.Button
+    Friend WithEvents btM12 As System.Windows.Forms.Button
+    Friend WithEvents btM03 As System.Windows.Forms.Button
+    Friend WithEvents btM04 As System.Windows.Forms.Button
+    Friend WithEvents btM00 As System.Windows.Forms.Button
+    Friend WithEvents btM13 As System.Windows.Forms.Button
+    Friend WithEvents btM14 As System.Windows.Forms.Button
+    Friend WithEvents btM05 As System.Windows.Forms.Button
+    Friend WithEvents btM06 As System.Windows.Forms.Button
+    Friend WithEvents btM11 As System.Windows.Forms.Button
+    Friend WithEvents ImageGroup1 As System.Windows.Forms.ImageList
+    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+    Friend WithEvents btG00 As System.Windows.Forms.Button
+    Friend WithEvents btG01 As System.Windows.Forms.Button
+    Friend WithEvents btG02 As System.Windows.Forms.Button
+    Friend WithEvents btG03 As System.Windows.Forms.Button
+    Friend WithEvents btG04 As System.Windows.Forms.Button
+    Friend WithEvents Dgv1 As System.Windows.Forms.DataGridView
+    Friend WithEvents btM07 As System.Windows.Forms.Button
+    Friend WithEvents btM08 As System.Windows.Forms.Button
+    Friend WithEvents btM09 As System.Windows.Forms.Button
+    Friend WithEvents Button3 As System.Windows.Forms.Button
+    Friend WithEvents Button4 As System.Windows.Forms.Button
+    Friend WithEvents btOnHold As System.Windows.Forms.Button
+    Friend WithEvents Button8 As System.Windows.Forms.Button
+    Friend WithEvents Button6 As System.Windows.Forms.Button
+    Friend WithEvents dgvTbl As System.Windows.Forms.DataGridView
+    Friend WithEvents Lk5 As System.Windows.Forms.Label
+    Friend WithEvents Lk1 As System.Windows.Forms.Label
+    Friend WithEvents Lk2 As System.Windows.Forms.Label
+    Friend WithEvents Lk3 As System.Windows.Forms.Label
+    Friend WithEvents Lk4 As System.Windows.Forms.Label
+    Friend WithEvents Lk6 As System.Windows.Forms.Label
+    Friend WithEvents Lk7 As System.Windows.Forms.Label
+    Friend WithEvents Lk9 As System.Windows.Forms.Label
+    Friend WithEvents Lk0 As System.Windows.Forms.Label
+    Friend WithEvents Lk15 As System.Windows.Forms.Label
+    Friend WithEvents Lk11 As System.Windows.Forms.Label
+    Friend WithEvents Lk12 As System.Windows.Forms.Label
+    Friend WithEvents Lk14 As System.Windows.Forms.Label
+    Friend WithEvents Lk13 As System.Windows.Forms.Label
+    Friend WithEvents Lk16 As System.Windows.Forms.Label
+    Friend WithEvents Lk8 As System.Windows.Forms.Label
+    Friend WithEvents Le1 As System.Windows.Forms.Label
+    Friend WithEvents txCal As System.Windows.Forms.TextBox
+    Friend WithEvents Lk10 As System.Windows.Forms.Label
+    Friend WithEvents btConfirm As System.Windows.Forms.Button
+    Friend WithEvents lb5 As System.Windows.Forms.Label
+    Friend WithEvents lb4 As System.Windows.Forms.Label
+End Class
