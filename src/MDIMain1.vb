@@ -4,8 +4,23 @@ Public Class MDIMain1
         AddHandler Me.Load, AddressOf MDIMain1_Load
     End Sub
 
-    Private Sub MDIMain1_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private WithEvents Timer1 As New Timer With {.Interval = 3000}
 
+    Private Sub MDIMain1_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+        myMain()
+        sysDown(False)
+        ' The screen's dpi now, which gridWidth compares with the 96 the forms were designed at.
+        dgvDpix2 = CreateGraphics().DpiX
+        statusRefresh()
+        Timer1.Start()
+    End Sub
+
+    Private Sub Timer1_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Timer1.Tick
+        statusRefresh()
+    End Sub
+
+    Private Sub MDIMain1_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        sysDown(True)
     End Sub
 
     Private Sub Button20_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button20.Click

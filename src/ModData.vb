@@ -103,4 +103,114 @@ Partial Module ModData
         ds.Dispose()
         disposeConn(conn)
     End Sub
+    ''' <summary>
+    ''' Runs sql on conn, which must be closed on entry and is closed again after. Errors are thrown
+    ''' to the caller, so dbDeleteDataDgv keeps a grid row whose delete failed.
+    ''' </summary>
+    Public Sub dbExecuteNonQuery(ByVal conn As SqlCeConnection, ByVal sql As String)
+        Dim cmd As New SqlCeCommand(sql, conn)
+        Try
+            conn.Open()
+            cmd.ExecuteNonQuery()
+        Finally
+            conn.Close()
+            cmd.Dispose()
+        End Try
+    End Sub
+    Public Sub doOrder1(ByVal da As SqlCeDataAdapter, ByVal ds As DataSet, ByVal dataTable As String)
+        Try
+            ' The adapter's insert, update and delete commands store the rows' changes.
+            da.Update(ds, dataTable)
+        Catch ex As Exception
+            statusMessage(MDIMain1.lbStatusPrinter, lenMessage, "ERR 252 " & ex.Message, True, "R")
+        End Try
+    End Sub
+    Public Sub daSelectCmd(ByVal da As SqlCeDataAdapter, ByVal ds As DataSet, ByVal conn As SqlCeConnection, ByVal dataTable As String, ByVal sqlStr As String)
+        Try
+            da.SelectCommand = New SqlCeCommand(sqlStr, conn)
+            avoidDupTable(ds, dataTable)
+            da.Fill(ds.Tables(dataTable))
+        Catch ex As Exception
+            statusMessage(MDIMain1.lbStatusPrinter, lenMessage, "ERR 253 " & ex.Message, True, "R")
+        End Try
+    End Sub
+    ''' <summary>
+    ''' Leaves dataTable in ds and empty, so the next Fill does not add its rows a second time.
+    ''' </summary>
+    Public Sub avoidDupTable(ByVal ds As DataSet, ByVal dataTable As String)
+        If ds.Tables.Contains(dataTable) Then ds.Tables(dataTable).Clear() Else ds.Tables.Add(dataTable)
+    End Sub
+    ''' <summary>
+    ''' Every row of dataTable in the database selfConStr &amp; dbPath goes into arr(field, row); a
+    ''' table with no rows gives an upper bound of -1 for the rows.
+    ''' </summary>
+    Public Sub readMenu(ByVal dbPath As String, ByVal dataTable As String, ByRef arr As String(,))
+        Dim conn As New SqlCeConnection(selfConStr & dbPath & dwp)
+        Try
+            Dim cmd As New SqlCeCommand("SELECT * FROM " & dataTable, conn)
+            conn.Open()
+            Dim dr As SqlCeDataReader = cmd.ExecuteReader
+            Dim rows As New List(Of String())
+            While dr.Read
+                Dim r(dr.FieldCount - 1) As String
+                For col = 0 To dr.FieldCount - 1
+                    r(col) = dr(col) & ""
+                Next
+                rows.Add(r)
+            End While
+            ReDim arr(dr.FieldCount - 1, rows.Count - 1)
+            For row = 0 To rows.Count - 1
+                For col = 0 To dr.FieldCount - 1
+                    arr(col, row) = rows(row)(col)
+                Next
+            Next
+            dr.Close()
+            cmd.Dispose()
+        Catch ex As Exception
+            statusMessage(MDIMain1.lbStatusPrinter, lenMessage, "ERR 254 " & ex.Message, True, "R")
+        Finally
+            conn.Close()
+        End Try
+    End Sub
+    Public Sub readStaff(ByVal dbPath As String, ByVal dataTable As String, ByRef arr As String(,))
+        readMenu(dbPath, dataTable, arr)
+    End Sub
+    ''' <summary>
+    ''' The Status of the TableTb row whose Invoice is invoice, 0 when there is none. flag is not
+    ''' used: the table database is always the host's.
+    ''' </summary>
+    Public Function statusOfInvoice(ByVal invoice As String, ByVal flag As Boolean) As Integer
+        Dim conn As New SqlCeConnection(hostConStr & "\db\TableDb" & dwp)
+        statusOfInvoice = 0
+        Try
+            Dim cmd As New SqlCeCommand("SELECT Status FROM TableTb WHERE Invoice = @Invoice", conn)
+            cmd.Parameters.Add("@Invoice", SqlDbType.NVarChar, 20, "Invoice").Value = invoice
+            conn.Open()
+            Dim dr As SqlCeDataReader = cmd.ExecuteReader
+            If dr.Read Then statusOfInvoice = dr(0)
+            dr.Close()
+        Catch ex As Exception
+            statusMessage(MDIMain1.lbStatusPrinter, lenMessage, "ERR 256 " & ex.Message, True, "R")
+        Finally
+            conn.Close()
+        End Try
+    End Function
+    ''' <summary>
+    ''' Sets Status of the TableTb row whose Invoice is invoice; flag is not used, as in
+    ''' statusOfInvoice.
+    ''' </summary>
+    Public Sub changeStatusInTableDb(ByVal status As Integer, ByVal invoice As String, ByVal flag As Boolean)
+        Dim conn As New SqlCeConnection(hostConStr & "\db\TableDb" & dwp)
+        Try
+            Dim cmd As New SqlCeCommand("UPDATE TableTb SET Status = @Status WHERE Invoice = @Invoice", conn)
+            cmd.Parameters.Add("@Status", SqlDbType.Int, 4, "Status").Value = status
+            cmd.Parameters.Add("@Invoice", SqlDbType.NVarChar, 20, "Invoice").Value = invoice
+            conn.Open()
+            cmd.ExecuteNonQuery()
+        Catch ex As Exception
+            statusMessage(MDIMain1.lbStatusPrinter, lenMessage, "ERR 257 " & ex.Message, True, "R")
+        Finally
+            conn.Close()
+        End Try
+    End Sub
 End Module

@@ -316,7 +316,7 @@ Module ModMain
         Return ft
     End Function
     Private Sub readStaffMessage()
-        lastMessage(MDIMain1.lbStatusMessage2, hostData & "\busy\all staff")
+        lastMessage(MDIMain1.lbStatusMessage2, hostData & "\busy\All Staff")
         If staffArray(0) <> space0 Then lastMessage(MDIMain1.lbStatusMessage, hostData & "\busy\" & staffArray(0) & ".in")
     End Sub
     Private Sub TableInUse()
@@ -348,6 +348,19 @@ Module ModMain
             err2 = True
         End Try
         statusMessage(MDIMain1.lbStatusLogin, lenMessage, st1, err2, "R")
+    End Sub
+    ''' <summary>
+    ''' Called by MDIMain1's timer: the staff messages, tables in use, staff logged in and the time.
+    ''' </summary>
+    Public Sub statusRefresh()
+        readStaffMessage()
+        TableInUse()
+        StaffLogIn()
+        MDIMain1.lbStatusTime.Text = myDate()
+        statusChange(MDIMain1.lbStatusMessage2, "\sound\in.wav")
+        statusChange(MDIMain1.lbStatusMessage, "\sound\in.wav")
+        statusChange(MDIMain1.lbStatusTable, "\sound\in.wav")
+        statusChange(MDIMain1.lbStatusLogin, "\sound\in.wav")
     End Sub
     Sub acceptKitChange()
         doOrder1(kitDa, kitDs, kitTb)
@@ -450,8 +463,7 @@ Module ModMain
                 If ti Then                              ' this file exited is THIS PC's confirm table name
                     bTt = My.Computer.FileSystem.ReadAllText(ttn)           'name file text
                     st1 = ":) from " & staffArray(0) & space1 & Now.ToString("ddd ddMMMyy HH:mm") & C13 & Chr(187) & space1
-                    ' The name matches "all staff" in readStaffMessage because Windows file names
-                    ' ignore case.
+                    ' readStaffMessage reads this file under the same name.
                     My.Computer.FileSystem.WriteAllText(hostData & "\busy\All Staff", Chr(187) & bTt & " please close " & tb & _
                                                      " for " & staffArray(0) & C13, True)
                     If i = 1 Then MsgBox(tb & " is using by " & bTt)
