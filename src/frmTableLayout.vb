@@ -15,6 +15,8 @@ Public Class frmTableLayout
     Private Sub readTables()
         ' The same tables as Table Order lists, each name in its status colour.
         dbDataToDgv(True, dgvLayout, conn, "SELECT TableName, Invoice, Status FROM TableTb Where Status> 0 Order By Status DESC, TableName")
+        dgvLayout.Columns(1).Visible = False
+        dgvLayout.Columns(2).Visible = False
         For Each r As DataGridViewRow In dgvLayout.Rows
             r.Cells(0).Style.ForeColor = tbColor(r.Cells(2).Value)
         Next
