@@ -20,6 +20,7 @@ Public Class MDIMain1
     End Sub
 
     Private Sub MDIMain1_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        Timer1.Stop()
         sysDown(True)
     End Sub
 

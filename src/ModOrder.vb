@@ -48,13 +48,13 @@ Module ModOrder
         disc1 = 0
         For i = 14 To dgv.Rows.Count - 1
             ' Row 9 column 2 holds the discount percent. For price 11, quantity 2 and 10%, the net
-            ' is 19.8 and the discount is 2.2. With a rate of 10, Service is (19.8 - 2.2) * 10 /
-            ' 110 = 1.6.
+            ' is 19.8 and the discount is 2.2. With a rate of 10, Service, the tax inside the net, is
+            ' 19.8 * 10 / 110 = 1.8.
             tax2 = dgv.Item(17, i).Value * (100 - dgv.Item(2, 9).Value) * dgv.Item(0, i).Value / 100
             taxPer = taxPer + tax2
             disc1 = dgv.Item(17, i).Value * dgv.Item(0, i).Value - tax2
             subDis = subDis + disc1
-            Service = (tax2 - disc1) * dgv.Item(18, i).Value / (100 + dgv.Item(18, i).Value)
+            Service = tax2 * dgv.Item(18, i).Value / (100 + dgv.Item(18, i).Value)
             Tax = Tax + Service
         Next
         ' This runs after row 11 was written, so an order with no lines ends with rows 6 to 13 at

@@ -396,6 +396,7 @@ Partial Public Class frmTableOrder
                 Dgv1.Item(5, row).Value = changeOrderArray(1)
                 Dgv1.Item(mLast, row).Value = changeOrderArray(2)
                 calOrder(row)
+                calTotal(Dgv1)
                 ' Editing releases a hold: 20 or 21 becomes 23, and 13 becomes 10.
                 If Dgv1.Item(6, row).Value = 20 Or Dgv1.Item(6, row).Value = 21 Then Dgv1.Item(6, row).Value = 23
                 If Dgv1.Item(6, row).Value = 13 Then Dgv1.Item(6, row).Value = 10

@@ -74,19 +74,44 @@ Public MustInherit Class ProgramTest
     End Sub
 
     ''' <summary>Answers the next message or input box with the given result, as a user would.</summary>
-    Protected Shared Sub Answer(ByVal result As DialogResult)
+    Protected Shared Sub Answer(ByVal result As DialogResult, Optional ByVal typed As String = Nothing)
+        OnDialog(Sub(f)
+                     If typed IsNot Nothing Then Descendants(f).OfType(Of TextBox)().First().Text = typed
+                     f.DialogResult = result
+                 End Sub)
+    End Sub
+
+    ''' <summary>Runs act on the next modal form (a message box or dialog) once it is showing.</summary>
+    Protected Shared Sub OnDialog(ByVal act As Action(Of Form))
         Dim t As New Timer With {.Interval = 50}
+        Pending.Add(t)
         AddHandler t.Tick, Sub()
-                               For Each f As Form In Application.OpenForms
-                                   If f.Modal Then
+                               For i = Application.OpenForms.Count - 1 To 0 Step -1
+                                   Dim f As Form = Application.OpenForms(i)
+                                   If f.Modal AndAlso f.Visible Then
                                        t.Stop()
-                                       f.DialogResult = result
+                                       Dialogs += 1
+                                       act(f)
                                        Exit Sub
                                    End If
                                Next
                            End Sub
         t.Start()
     End Sub
+
+    Private Shared ReadOnly Pending As New List(Of Timer)
+
+    ''' <summary>How many modal forms OnDialog has met.</summary>
+    Protected Shared Dialogs As Integer
+
+    Protected Shared Iterator Function Descendants(ByVal c As Control) As IEnumerable(Of Control)
+        For Each child As Control In c.Controls
+            Yield child
+            For Each d In Descendants(child)
+                Yield d
+            Next
+        Next
+    End Function
 
     Protected Function Query(ByVal db As String, ByVal sql As String) As Object
         Using conn As New SqliteConnection("Data Source=" & Path.Combine(DataDir, "db", db & ".sdf"))
@@ -98,10 +123,16 @@ Public MustInherit Class ProgramTest
     End Function
 
     Public Overridable Sub Dispose() Implements IDisposable.Dispose
+        For Each t In Pending
+            t.Dispose()
+        Next
+        Pending.Clear()
         For i = Application.OpenForms.Count - 1 To 0 Step -1
             Application.OpenForms(i).Close()
         Next
         Application.DoEvents()
-        MyProject.Forms.MDIMain1.Dispose()
+        MyProject.Forms.frmTableOrder = Nothing
+        MyProject.Forms.frmTableLayout = Nothing
+        MyProject.Forms.MDIMain1 = Nothing
     End Sub
 End Class
