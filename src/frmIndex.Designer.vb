@@ -18,7 +18,7 @@ Partial Class frmIndex
         '
         'frmIndex
         '
-        Me.ClientSize = New System.Drawing.Size(640, 480)
+        Me.ClientSize = New System.Drawing.Size(720, 400)
         Me.Controls.Add(Me.TextBox1)
         Me.Name = "frmIndex"
         Me.Text = "Read me"
