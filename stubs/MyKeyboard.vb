@@ -43,7 +43,7 @@ Namespace My
             Dim e As New KeyPressEventArgs(c)
             GetType(Control).GetMethod("OnKeyPress", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(tb, New Object() {e})
             If e.Handled Then Exit Sub
-            If TypeOf tb Is TextBox AndAlso tb.TextLength - tb.SelectionLength >= tb.MaxLength Then Exit Sub
+            If tb.TextLength - tb.SelectionLength >= tb.MaxLength Then Exit Sub
             tb.SelectedText = c
         End Sub
 
