@@ -22,6 +22,7 @@ Partial Class frmTableLayout
         Me.dgvLayout.AllowUserToDeleteRows = False
         Me.dgvLayout.BackgroundColor = System.Drawing.Color.PaleGoldenrod
         Me.dgvLayout.ColumnHeadersVisible = False
+        Me.dgvLayout.ColumnCount = 3
         Me.dgvLayout.Location = New System.Drawing.Point(12, 12)
         Me.dgvLayout.MultiSelect = False
         Me.dgvLayout.Name = "dgvLayout"
