@@ -31,7 +31,8 @@ Partial Module ModData
             End If
         Catch ex As Exception
             ' An error is shown in the status bar and not rethrown. Rows deleted before it stay
-            ' deleted.
+            ' deleted, and a grid hidden for the deletes is shown again.
+            dgv.Visible = True
             statusMessage(MDIMain1.lbStatusPrinter, lenMessage, "ERR 259" & ex.Message, True, "R")
         End Try
     End Sub
@@ -57,6 +58,7 @@ Partial Module ModData
             cmd.Connection.Close()
             cmd.Dispose()
         Catch ex As Exception
+            conn.Close()
             statusMessage(MDIMain1.lbStatusPrinter, lenMessage, "ERR 262" & ex.Message, True, "R")
         End Try
     End Sub
@@ -92,8 +94,7 @@ Partial Module ModData
         If conn.State = ConnectionState.Closed Then conn.Open()
     End Sub
     Public Sub disposeConn(ByVal conn As SqlCeConnection)
-        ' A connection that is not Open is left undisposed.
-        If conn IsNot Nothing AndAlso conn.State = ConnectionState.Open Then conn.Dispose()
+        If conn IsNot Nothing Then conn.Dispose()
     End Sub
     Public Sub disposeDataObject(ByVal da As SqlCeDataAdapter, ByVal ds As DataSet, ByVal conn As SqlCeConnection)
         For Each dt As DataTable In ds.Tables

@@ -424,10 +424,10 @@ Module ModMain
             Dim dt As Date
             If My.Computer.FileSystem.FileExists(fName2) Then
                 ft = My.Computer.FileSystem.ReadAllText(fName2)
-                ' The saved time is cut just after its first "M", as in an AM/PM time; text
-                ' without an "M" makes CDate throw and ends in ERR 218.
+                ' The saved time is cut just after its first "M", as in an AM/PM time; a 24-hour
+                ' time, without an "M", is read whole.
                 i = InStr(ft, "M")
-                ft = ft.Substring(0, i)
+                If i > 0 Then ft = ft.Substring(0, i)
                 ' An exit time later than now means the PC clock went back since the last
                 ' shutdown.
                 If CDate(ft) > Now Then      'form class close form cancel shut down current time is behind exit time
@@ -504,13 +504,13 @@ Module ModMain
         End If
     End Sub
     Sub mySendkeys(ByVal st As String)              'to pad out problem of sending default +% in sendkey method
-        Dim t1 As Char
+        Dim t1 As Char, sk As String = "+%^~(){}"
         If st = space0 Then Exit Sub
-        If st.Contains("+") Or st.Contains("%") Then
+        If st.IndexOfAny(sk.ToCharArray) >= 0 Then
             For Each t1 In st
-                If CStr(t1) = "%" Or CStr(t1) = "+" Then
-                    ' In SendKeys + and % mean Shift and Alt; braces send them as plain
-                    ' characters.
+                If sk.Contains(t1) Then
+                    ' In SendKeys + % ^ mean Shift, Alt and Ctrl, ~ Enter, ( ) a group and { } a
+                    ' key name; braces send them as plain characters.
                     My.Computer.Keyboard.SendKeys("{" & t1 & "}")
                 Else
                     My.Computer.Keyboard.SendKeys(t1)

@@ -130,7 +130,7 @@ Partial Public Class frmTableOrder
     Private Sub focusTable()
 
         ' If no grid cell holds tableArray(0), the current cell is left as it was.
-        If tableArray(1) = dgvTbl.CurrentCell.Value Then Exit Sub
+        If tableArray(0) = dgvTbl.CurrentCell.Value Then Exit Sub
         Dim i1 As Integer = 0
 
         For i1 = 0 To dgvTbl.Rows.Count - 1
@@ -232,6 +232,8 @@ Partial Public Class frmTableOrder
 
 
                             DirectCast(oControl, Button).Text = TblMenuTem(1, i)
+                            ' The picture shown before is released, so its file is not held.
+                            If DirectCast(oControl, Button).Image IsNot Nothing Then DirectCast(oControl, Button).Image.Dispose()
 
                             If My.Computer.FileSystem.FileExists(charPic) Then
                                 DirectCast(oControl, Button).Image = Image.FromFile(charPic)

@@ -25,6 +25,8 @@ Partial Public Class frmTableOrder
                             c1.Tag = ModMenu.TblGroup(0, i)
                             Dim c2 As String = ModMain.selfData & "\pic\menu\" & ModMenu.TblGroup(3, i)
                             CType(c1, Button).Text = ModMenu.TblGroup(1, i)
+                            ' The picture shown before is released, so its file is not held.
+                            If CType(c1, Button).Image IsNot Nothing Then CType(c1, Button).Image.Dispose()
                             If My.Computer.FileSystem.FileExists(c2) Then
                                 CType(c1, Button).Image = Image.FromFile(c2)
                                 CType(c1, Button).Font = font1
@@ -314,7 +316,7 @@ Partial Public Class frmTableOrder
             ' it stays in the grid. The enumeration stops right after the delete.
             If Dgv1(6, i).Value = 25 Then
                 For Each rNsert In dsOrder.Tables(tbOrder).Rows
-                    If rNsert(7) = Dgv1(7, i).Value Then
+                    If rNsert.RowState <> DataRowState.Deleted AndAlso rNsert(7) = Dgv1(7, i).Value Then
                         rNsert.Delete()
                         Dgv1.Rows.RemoveAt(i)
                         ok1 = True
@@ -372,7 +374,7 @@ Partial Public Class frmTableOrder
                     End If
 
                     For Each rUpdate In dsOrder.Tables(tbOrder).Rows
-                        If rUpdate(7) = Dgv1(7, i).Value Then
+                        If rUpdate.RowState <> DataRowState.Deleted AndAlso rUpdate(7) = Dgv1(7, i).Value Then
                             rUpdate.BeginEdit()
                             For j As Integer = 0 To 18
                                 ' Column 7 is the match key, so it is left as stored.

@@ -247,9 +247,9 @@ Partial Public Class frmTableOrder
         If Not TypeOf Me.ActiveControl Is TextBox Then Exit Sub
         If Trim(txCal.Text) = space0 Then Exit Sub
         If Val(txCal.Text) > 0 Then
-            ' Otherwise the first character, the minus sign of a negative entry, is removed.
+            ' A negative entry loses its first character, the minus sign; zero is left as it is.
             txCal.Text = "-" & txCal.Text
-        Else
+        ElseIf Val(txCal.Text) < 0 Then
             txCal.Text = txCal.Text.Substring(1)
         End If
         My.Computer.Keyboard.SendKeys("{END}")

@@ -163,6 +163,8 @@ Partial Public Class frmTableOrder
                             ctrl.Tag = TblMenuTem(0, jTbl)
                             buName = selfData & "\pic\menu\" & TblMenuTem(6, jTbl)
                             CType(ctrl, Button).Text = TblMenuTem(1, jTbl)
+                            ' The picture shown before is released, so its file is not held.
+                            If CType(ctrl, Button).Image IsNot Nothing Then CType(ctrl, Button).Image.Dispose()
                             If My.Computer.FileSystem.FileExists(buName) Then
                                 CType(ctrl, Button).Image = Image.FromFile(buName)
                                 CType(ctrl, Button).Font = font1

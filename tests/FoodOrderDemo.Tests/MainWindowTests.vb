@@ -43,6 +43,13 @@ Public Class MainWindowTests
         Assert.False(File.Exists(out))
         Assert.True(File.Exists(Path.Combine(DataDir, "busy", "in.sy1")))
         Assert.DoesNotContain("ERR", m.lbStatusPrinter.Text)
+        ' A clock in 24-hour style writes no AM or PM.
+        m.Close()
+        MyProject.Forms.MDIMain1 = Nothing
+        File.WriteAllText(out, Now.AddHours(-1).ToString("MM/dd/yyyy HH:mm:ss"))
+        m = StartMain()
+        Assert.False(File.Exists(out))
+        Assert.DoesNotContain("ERR", m.lbStatusPrinter.Text)
     End Sub
 
     <Fact>

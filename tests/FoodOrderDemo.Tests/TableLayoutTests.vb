@@ -48,6 +48,39 @@ Public Class TableLayoutTests
     End Sub
 
     <Fact>
+    Public Sub SetupAddsAfterAFailedRead()
+        Dim db = IO.Path.Combine(DataDir, "db", "TableDb.sdf")
+        IO.File.Move(db, db & ".bak")
+        IO.File.WriteAllText(db, "")
+        Dim m = StartMain()
+        TableSetup(m, Sub(d)
+                          IO.File.Delete(db)
+                          IO.File.Move(db & ".bak", db)
+                          d.txTable.Text = "T9"
+                          d.btAdd.PerformClick()
+                      End Sub)
+        Assert.Equal(1L, Query("TableDb", "SELECT COUNT(*) FROM TableTb WHERE TableName = 'T9'"))
+    End Sub
+
+    <Fact>
+    Public Sub SetupShowsItsGridAgainAfterAFailedDelete()
+        Dim db = IO.Path.Combine(DataDir, "db", "TableDb.sdf"), shown As Boolean
+        Dim m = StartMain()
+        TableSetup(m, Sub(d)
+                          d.dgvSetup.ClearSelection()
+                          d.dgvSetup.Rows(6).Selected = True
+                          d.dgvSetup.Rows(7).Selected = True
+                          IO.File.Move(db, db & ".bak")
+                          Answer(DialogResult.Yes)
+                          d.btDelete.PerformClick()
+                          IO.File.Move(db & ".bak", db)
+                          shown = d.dgvSetup.Visible
+                      End Sub)
+        Assert.True(shown)
+        Assert.Equal(8L, Query("TableDb", "SELECT COUNT(*) FROM TableTb"))
+    End Sub
+
+    <Fact>
     Public Sub ChoosingATableOpensItsOrder()
         Dim f = OpenTableOrder("T2")
         f.Controls.OfType(Of Button)().First(Function(b) b.Text = "Spring Rolls").PerformClick()

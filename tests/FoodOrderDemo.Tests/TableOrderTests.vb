@@ -73,6 +73,22 @@ Public Class TableOrderTests
     End Sub
 
     <Fact>
+    Public Sub SendKeysTypesKeyCharactersPlainly()
+        Dim f = OpenTableOrder()
+        Dim typed As String = Nothing
+        OnDialog(Sub(d)
+                     Dim k = CType(d, frmKBoard)
+                     k.txLog2.Text = ""
+                     k.ActiveControl = k.txLog2
+                     mySendkeys("(a{b}c)")
+                     typed = k.txLog2.Text
+                     d.DialogResult = DialogResult.Cancel
+                 End Sub)
+        f.btFind.PerformClick()
+        Assert.Equal("(a{b}c)", typed)
+    End Sub
+
+    <Fact>
     Public Sub PlusMinusAndTheQuantityStep()
         Dim f = OpenTableOrder("T1")
         MenuButton(f, "Spring Rolls").PerformClick()
@@ -120,6 +136,23 @@ Public Class TableOrderTests
         f.btOnHold.PerformClick()
         f.btConfirm.PerformClick()
         Assert.Equal(1L, Query("orderdb", "SELECT COUNT(*) FROM OrderTb WHERE Status = 20"))
+    End Sub
+
+    <Fact>
+    Public Sub ACancelledStoredLineIsDeletedOnConfirm()
+        Dim f = OpenTableOrder("T1")
+        MenuButton(f, "Spring Rolls").PerformClick()
+        f.btOnHold.PerformClick()
+        MenuButton(f, "Garlic Bread").PerformClick()
+        f.btOnHold.PerformClick()
+        f.btConfirm.PerformClick()
+        f.Dgv1.CurrentCell = f.Dgv1(1, 14)
+        f.Button4.PerformClick()
+        f.Dgv1.CurrentCell = f.Dgv1(1, 15)
+        f.btOnHold.PerformClick()
+        f.btConfirm.PerformClick()
+        Assert.Equal(0L, Query("orderdb", "SELECT COUNT(*) FROM OrderTb WHERE MenuItem = 'Spring Rolls'"))
+        Assert.Equal(50L, Query("orderdb", "SELECT Status FROM OrderTb WHERE MenuItem = 'Garlic Bread'"))
     End Sub
 
     <Fact>
