@@ -44,7 +44,6 @@ Module ModMain
     Public kitTb As String = "kitTb"
     Public C13 As String = C13
     Public dwp As String = ".sdf; Password =<db-password>"
-    'new
     Public lenMessage As Integer = 40
 #Region "method"
 

@@ -16,19 +16,12 @@ Partial Public Class frmTableOrder
         ' Item 2 (Status) sets the table name's colour.
         dgvTbl.Item(c1, i).Style.ForeColor = tbColor(da1ds.Tables(da1Table).Rows(iRow).Item(2))
     End Sub
-    'Variable from menu
 
     ' Menu
     Private Const mName As String = "btM"
     Private Const mLast As Integer = 17
-    'End Variable from menu
-    'Variable from orders
     Private Const tbOrder As String = "OrderTb"
 
-    'End Declare from orders
-    'table
-
-    'end table
     Private Sub frmTableOrder_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         topLeft(Me)
     End Sub
@@ -146,7 +139,6 @@ Partial Public Class frmTableOrder
         Next
 
     End Sub
-    'Below code from frmTableOrder
     Private Sub allCmd()
         da1Select()
         da1Update()
