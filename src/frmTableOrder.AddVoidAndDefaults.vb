@@ -118,7 +118,7 @@ Partial Public Class frmTableOrder
     Private Sub txPay9_MouseLeave(sender As Object, e As EventArgs) Handles txPay9.MouseLeave
         sender.width = 16
     End Sub
-    Private Sub txCal_Click(sender As Object, e As EventArgs) Handles txCal.Click, txPay0.Click, txPay1.Click, txPay2.Click, txPay3.Click, txPay4.Click, txPay5.Click, txxxx8.Click, txxxx13.Click
+    Private Sub txCal_Click(sender As Object, e As EventArgs) Handles txCal.Click, txPay0.Click, txPay1.Click, txPay2.Click, txPay3.Click, txPay4.Click, txPay5.Click, txDiscount.Click, txSurcharge.Click
         My.Computer.Keyboard.SendKeys("{HOME}+{END}")
     End Sub
     Private Sub btQty_Click(sender As Object, e As EventArgs) Handles btQty.Click
@@ -185,12 +185,12 @@ Partial Public Class frmTableOrder
 
     Private Sub Label4_Click(sender As Object, e As EventArgs) Handles Label4.Click
         Dim mStr As String, mDen As Single
-        mStr = InputBox("Set default discount %", , Val(txxxx8.Text))
+        mStr = InputBox("Set default discount %", , Val(txDiscount.Text))
         If mStr = space0 Then Exit Sub
         mDen = CSng(Val(mStr))
-        txxxx8.Text = Format(mDen, "0.00")
-        txxxx8.Tag = txxxx8.Text
-        My.Computer.FileSystem.WriteAllText(selfData & "\db\table.dis", txxxx8.Text, False)
+        txDiscount.Text = Format(mDen, "0.00")
+        txDiscount.Tag = txDiscount.Text
+        My.Computer.FileSystem.WriteAllText(selfData & "\db\table.dis", txDiscount.Text, False)
     End Sub
 
     Private Sub dgvTbl_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles dgvTbl.CellContentClick
@@ -233,7 +233,7 @@ Partial Public Class frmTableOrder
         My.Computer.FileSystem.WriteAllText(selfData & "\db\table.lng", sender.text, False)
     End Sub
 
-    Private Sub txxxx13_TextChanged(sender As Object, e As EventArgs) Handles txPay0.TextChanged, txPay1.TextChanged, txPay3.TextChanged, txPay2.TextChanged, txPay4.TextChanged, txPay5.TextChanged, txxxx8.TextChanged, txxxx13.TextChanged
+    Private Sub txSurcharge_TextChanged(sender As Object, e As EventArgs) Handles txPay0.TextChanged, txPay1.TextChanged, txPay3.TextChanged, txPay2.TextChanged, txPay4.TextChanged, txPay5.TextChanged, txDiscount.TextChanged, txSurcharge.TextChanged
         If Dgv1.Rows.Count > 1 Then doConfirmVisible(True)
     End Sub
     Private Sub doConfirmVisible(b As Boolean)

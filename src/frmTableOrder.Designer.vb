@@ -103,7 +103,7 @@ Partial Class frmTableOrder
         Me.Label1 = New System.Windows.Forms.Label()
         Me.txPay11 = New System.Windows.Forms.TextBox()
         Me.txPay10 = New System.Windows.Forms.TextBox()
-        Me.txxxx8 = New System.Windows.Forms.TextBox()
+        Me.txDiscount = New System.Windows.Forms.TextBox()
         Me.txPay6 = New System.Windows.Forms.TextBox()
         Me.txPay12 = New System.Windows.Forms.TextBox()
         Me.txPay7 = New System.Windows.Forms.TextBox()
@@ -118,7 +118,7 @@ Partial Class frmTableOrder
         Me.LK17 = New System.Windows.Forms.Label()
         Me.Label3 = New System.Windows.Forms.Label()
         Me.lb13 = New System.Windows.Forms.Label()
-        Me.txxxx13 = New System.Windows.Forms.TextBox()
+        Me.txSurcharge = New System.Windows.Forms.TextBox()
         Me.lb8 = New System.Windows.Forms.Label()
         Me.btFind = New System.Windows.Forms.Button()
         Me.btPack = New System.Windows.Forms.Button()
@@ -1190,17 +1190,17 @@ Partial Class frmTableOrder
         Me.txPay10.Tag = "Please Pay"
         Me.txPay10.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
-        'txxxx8
+        'txDiscount
         '
-        Me.txxxx8.Font = New System.Drawing.Font("Courier New", 12.0!)
-        Me.txxxx8.Location = New System.Drawing.Point(559, 529)
-        Me.txxxx8.Margin = New System.Windows.Forms.Padding(4)
-        Me.txxxx8.MaxLength = 20
-        Me.txxxx8.Multiline = True
-        Me.txxxx8.Name = "txxxx8"
-        Me.txxxx8.Size = New System.Drawing.Size(71, 42)
-        Me.txxxx8.TabIndex = 86
-        Me.txxxx8.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.txDiscount.Font = New System.Drawing.Font("Courier New", 12.0!)
+        Me.txDiscount.Location = New System.Drawing.Point(559, 529)
+        Me.txDiscount.Margin = New System.Windows.Forms.Padding(4)
+        Me.txDiscount.MaxLength = 20
+        Me.txDiscount.Multiline = True
+        Me.txDiscount.Name = "txDiscount"
+        Me.txDiscount.Size = New System.Drawing.Size(71, 42)
+        Me.txDiscount.TabIndex = 86
+        Me.txDiscount.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
         'txPay6
         '
@@ -1372,17 +1372,17 @@ Partial Class frmTableOrder
         Me.lb13.Text = "Surcharge"
         Me.lb13.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
-        'txxxx13
+        'txSurcharge
         '
-        Me.txxxx13.Font = New System.Drawing.Font("Courier New", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.txxxx13.Location = New System.Drawing.Point(559, 572)
-        Me.txxxx13.Margin = New System.Windows.Forms.Padding(4)
-        Me.txxxx13.MaxLength = 20
-        Me.txxxx13.Multiline = True
-        Me.txxxx13.Name = "txxxx13"
-        Me.txxxx13.Size = New System.Drawing.Size(121, 42)
-        Me.txxxx13.TabIndex = 70
-        Me.txxxx13.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.txSurcharge.Font = New System.Drawing.Font("Courier New", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txSurcharge.Location = New System.Drawing.Point(559, 572)
+        Me.txSurcharge.Margin = New System.Windows.Forms.Padding(4)
+        Me.txSurcharge.MaxLength = 20
+        Me.txSurcharge.Multiline = True
+        Me.txSurcharge.Name = "txSurcharge"
+        Me.txSurcharge.Size = New System.Drawing.Size(121, 42)
+        Me.txSurcharge.TabIndex = 70
+        Me.txSurcharge.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
         'lb8
         '
@@ -1939,7 +1939,7 @@ Partial Class frmTableOrder
         Me.Controls.Add(Me.Label1)
         Me.Controls.Add(Me.txPay11)
         Me.Controls.Add(Me.txPay10)
-        Me.Controls.Add(Me.txxxx8)
+        Me.Controls.Add(Me.txDiscount)
         Me.Controls.Add(Me.txPay6)
         Me.Controls.Add(Me.txPay12)
         Me.Controls.Add(Me.txPay7)
@@ -1950,7 +1950,7 @@ Partial Class frmTableOrder
         Me.Controls.Add(Me.lb0)
         Me.Controls.Add(Me.lb1)
         Me.Controls.Add(Me.txPay0)
-        Me.Controls.Add(Me.txxxx13)
+        Me.Controls.Add(Me.txSurcharge)
         Me.Controls.Add(Me.txPay1)
         Me.Controls.Add(Me.txPay3)
         Me.Controls.Add(Me.txPay2)

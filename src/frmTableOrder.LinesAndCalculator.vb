@@ -275,9 +275,9 @@ Partial Public Class frmTableOrder
             Case "lb5"
                 addCalResult(sender.text, txPay5)
             Case "lb8"
-                addCalResult(sender.text, txxxx8)
+                addCalResult(sender.text, txDiscount)
             Case "lb13"
-                addCalResult(sender.text, txxxx13)
+                addCalResult(sender.text, txSurcharge)
         End Select
     End Sub
 
@@ -291,7 +291,7 @@ Partial Public Class frmTableOrder
         End Select
     End Sub
 
-    Private Sub txPay1_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txCal.KeyPress, txxxx8.KeyPress, txxxx13.KeyPress, txPay4.KeyPress, txPay3.KeyPress, txPay1.KeyPress, txPay2.KeyPress, txPay0.KeyPress, txPay5.KeyPress
+    Private Sub txPay1_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txCal.KeyPress, txDiscount.KeyPress, txSurcharge.KeyPress, txPay4.KeyPress, txPay3.KeyPress, txPay1.KeyPress, txPay2.KeyPress, txPay0.KeyPress, txPay5.KeyPress
         If e.KeyChar = Chr(8) Then Exit Sub
         ' Backspace always passes. A space, or any key that would make the text non-numeric when
         ' appended at the end, is dropped. For example, "12" then "a" is rejected, while "1" then

@@ -61,8 +61,8 @@ Partial Public Class frmTableOrder
         Dgv1.Tag = space0
 
         ' Without the file, Tag keeps its previous value and Text is still copied from it.
-        If My.Computer.FileSystem.FileExists(selfData & "\db\table.dis") Then txxxx8.Tag = My.Computer.FileSystem.ReadAllText(selfData & "\db\table.dis")
-        txxxx8.Text = txxxx8.Tag
+        If My.Computer.FileSystem.FileExists(selfData & "\db\table.dis") Then txDiscount.Tag = My.Computer.FileSystem.ReadAllText(selfData & "\db\table.dis")
+        txDiscount.Text = txDiscount.Tag
 
 
         If My.Computer.FileSystem.FileExists(selfData & "\db\detail.tbl") Then

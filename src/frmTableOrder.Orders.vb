@@ -125,7 +125,7 @@ Partial Public Class frmTableOrder
         For i As Integer = 0 To 12
             Dgv1.Rows(i).Visible = False
         Next
-        Dgv1.Item(2, 9).Value = Val(txxxx8.Tag)
+        Dgv1.Item(2, 9).Value = Val(txDiscount.Tag)
 
         ' Tag "1" marks a header not yet stored, so it is inserted; otherwise the stored header is
         ' updated.
@@ -190,8 +190,8 @@ Partial Public Class frmTableOrder
                         c1.Text = space0
                     Else
                         ' The name suffix is used as the header row index, so every txPay box must
-                        ' end in a row number from 0 to 13. txxxx8 and txxxx13 don't match the
-                        ' prefix and are filled below.
+                        ' end in a row number from 0 to 13. txDiscount and txSurcharge don't match
+                        ' the prefix and are filled below.
                         Dim i As Integer = c1.Name.Substring(5)
                         If Dgv1(3, i).Value = 0 Then
                             c1.Text = space0
@@ -203,13 +203,13 @@ Partial Public Class frmTableOrder
             End If
         Next
         If Dgv1.Rows.Count > 0 Then
-            txxxx8.Text = Format(Dgv1(2, 9).Value, dec2)
+            txDiscount.Text = Format(Dgv1(2, 9).Value, dec2)
 
             If Dgv1(3, 8).Value = 0 Then
-                txxxx13.Text = space0
+                txSurcharge.Text = space0
 
             Else
-                txxxx13.Text = Format(Dgv1(3, 8).Value, dec2)
+                txSurcharge.Text = Format(Dgv1(3, 8).Value, dec2)
 
             End If
             ' A zero or positive balance shows green with txPay11's tag as the label; a negative
@@ -222,7 +222,7 @@ Partial Public Class frmTableOrder
                 lbChange.Text = txPay10.Tag
             End If
         Else
-            txxxx8.Text = txxxx8.Tag
+            txDiscount.Text = txDiscount.Tag
         End If
     End Sub
 
@@ -235,8 +235,8 @@ Partial Public Class frmTableOrder
         Dgv1.Item(3, 4).Value = Val(txPay4.Text)
         Dgv1.Item(3, 5).Value = Val(txPay5.Text)
 
-        Dgv1.Item(2, 9).Value = Val(txxxx8.Text)
-        Dgv1.Item(3, 8).Value = Val(txxxx13.Text)
+        Dgv1.Item(2, 9).Value = Val(txDiscount.Text)
+        Dgv1.Item(3, 8).Value = Val(txSurcharge.Text)
 
 
     End Sub

@@ -17,7 +17,7 @@ Partial Class frmTableOrder
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents txPay11 As System.Windows.Forms.TextBox
     Friend WithEvents txPay10 As System.Windows.Forms.TextBox
-    Friend WithEvents txxxx8 As System.Windows.Forms.TextBox
+    Friend WithEvents txDiscount As System.Windows.Forms.TextBox
     Friend WithEvents txPay6 As System.Windows.Forms.TextBox
     Friend WithEvents txPay12 As System.Windows.Forms.TextBox
     Friend WithEvents txPay7 As System.Windows.Forms.TextBox
@@ -35,7 +35,7 @@ Partial Class frmTableOrder
     Friend WithEvents LK17 As System.Windows.Forms.Label
     Friend WithEvents Label3 As System.Windows.Forms.Label
     Friend WithEvents lb13 As System.Windows.Forms.Label
-    Friend WithEvents txxxx13 As System.Windows.Forms.TextBox
+    Friend WithEvents txSurcharge As System.Windows.Forms.TextBox
     Friend WithEvents lb8 As System.Windows.Forms.Label
     Friend WithEvents Button2 As System.Windows.Forms.Button
     Friend WithEvents Button5 As System.Windows.Forms.Button

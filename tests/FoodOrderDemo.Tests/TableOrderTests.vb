@@ -234,7 +234,7 @@ Public Class TableOrderTests
         Dim f = OpenTableOrder("T1")
         MenuButton(f, "Spring Rolls").PerformClick()
         f.Button3.PerformClick()
-        f.txxxx8.Text = "10"
+        f.txDiscount.Text = "10"
         f.btConfirm.PerformClick()
         ' 2 x 4.50 less 10% is 8.10, which holds 8.10 x 10 / 110 of tax.
         Assert.Equal("8.10", f.txPay10.Text)
@@ -283,7 +283,7 @@ Public Class TableOrderTests
         Assert.Equal(27, f.GroupBox1.Height)
         Answer(DialogResult.OK, "10")
         ClickOn(f.Label4)
-        Assert.Equal("10.00", f.txxxx8.Text)
+        Assert.Equal("10.00", f.txDiscount.Text)
         Answer(DialogResult.OK, "4")
         ClickOn(f.lbFont)
         Assert.Equal(Color.Red, f.btM00.ForeColor)
