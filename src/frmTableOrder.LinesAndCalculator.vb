@@ -151,14 +151,14 @@ Partial Public Class frmTableOrder
             ' Only the first data row whose column 1 matches the table's key is changed. Its key
             ' is replaced by a new myRnd value, its status set to 1, and it is saved through
             ' doOrder1.
-            For Each r As DataRow In da1ds.Tables(da1Table).Rows
+            For Each r As DataRow In dsTable.Tables(tbTable).Rows
                 If tableArray(1) = r.Item(1) Then
                     tableArray(1) = myRnd()
                     r.BeginEdit()
                     r.Item(1) = tableArray(1)
                     r.Item(2) = 1
                     r.EndEdit()
-                    Call doOrder1(da1, da1ds, da1Table)
+                    Call doOrder1(daTable, dsTable, tbTable)
                     ' dgvTbl keeps each table as three adjacent cells: the name, the key at +1 and
                     ' the status at +2. These are kept in step with the saved row.
                     dgvTbl.Item(dgvTbl.CurrentCell.ColumnIndex + 2, dgvTbl.CurrentCell.RowIndex).Value = 1

@@ -6,15 +6,15 @@ Partial Public Class frmTableOrder
     ''' Each grid row shows two table records side by side: columns 0-2 take the even record and
     ''' columns 3-5 the odd one, so grid row 2 with c1 = 3 reads record 5.
     ''' </summary>
-    Private Sub da1ToDgvTbl(ByVal i As Integer, ByVal c1 As Integer)
+    Private Sub daTableToDgvTbl(ByVal i As Integer, ByVal c1 As Integer)
         Dim iRow As Integer = i * 2
         If c1 = 3 Then iRow += 1
 
-        dgvTbl.Item(c1, i).Value = da1ds.Tables(da1Table).Rows(iRow).Item(0)
-        dgvTbl.Item(c1 + 1, i).Value = da1ds.Tables(da1Table).Rows(iRow).Item(1)
-        dgvTbl.Item(c1 + 2, i).Value = da1ds.Tables(da1Table).Rows(iRow).Item(2)
+        dgvTbl.Item(c1, i).Value = dsTable.Tables(tbTable).Rows(iRow).Item(0)
+        dgvTbl.Item(c1 + 1, i).Value = dsTable.Tables(tbTable).Rows(iRow).Item(1)
+        dgvTbl.Item(c1 + 2, i).Value = dsTable.Tables(tbTable).Rows(iRow).Item(2)
         ' Item 2 (Status) sets the table name's colour.
-        dgvTbl.Item(c1, i).Style.ForeColor = tbColor(da1ds.Tables(da1Table).Rows(iRow).Item(2))
+        dgvTbl.Item(c1, i).Style.ForeColor = tbColor(dsTable.Tables(tbTable).Rows(iRow).Item(2))
     End Sub
 
     ' Menu
@@ -35,7 +35,7 @@ Partial Public Class frmTableOrder
         tableArray(1) = space0
         tableArray(2) = space0
 
-        disposeDataObject(da1, da1ds, da1Conn)
+        disposeDataObject(daTable, dsTable, connTable)
         disposeDataObject(daOrder, dsOrder, connOrder)
 
     End Sub
@@ -140,9 +140,9 @@ Partial Public Class frmTableOrder
 
     End Sub
     Private Sub allCmd()
-        da1Select()
-        da1Update()
-        da1Read()
+        daTableSelect()
+        daTableUpdate()
+        daTableRead()
         ' connOrder must exist before the delete command below is bound to it.
         connOrder = New SqlCeConnection(hostConStr & "\db\orderdb" & dwp)
         dsOrder.Tables.Add(tbOrder)
@@ -171,19 +171,19 @@ Partial Public Class frmTableOrder
         mRows = TblMenuAGroup(gCode)
 
     End Sub
-    Private Sub da1Update()
-        da1.UpdateCommand = New SqlCeCommand("Update TableTb Set Invoice=@Invoice, Status=@Status Where TableName=@TableName")
-        da1.UpdateCommand.Parameters.Add("@Invoice", SqlDbType.NVarChar, 20, "Invoice")
-        da1.UpdateCommand.Parameters.Add("@TableName", SqlDbType.NVarChar, 10, "TableName")
-        da1.UpdateCommand.Parameters.Add("@Status", SqlDbType.Real, 4, "Status")
-        da1.UpdateCommand.Connection = da1Conn
+    Private Sub daTableUpdate()
+        daTable.UpdateCommand = New SqlCeCommand("Update TableTb Set Invoice=@Invoice, Status=@Status Where TableName=@TableName")
+        daTable.UpdateCommand.Parameters.Add("@Invoice", SqlDbType.NVarChar, 20, "Invoice")
+        daTable.UpdateCommand.Parameters.Add("@TableName", SqlDbType.NVarChar, 10, "TableName")
+        daTable.UpdateCommand.Parameters.Add("@Status", SqlDbType.Real, 4, "Status")
+        daTable.UpdateCommand.Connection = connTable
     End Sub
 
-    Private Sub da1Select()
+    Private Sub daTableSelect()
         ' The connection is assigned before daSelectCmd uses it.
-        da1Conn = New SqlCeConnection(hostConStr & "\db\TableDb" & dwp)
+        connTable = New SqlCeConnection(hostConStr & "\db\TableDb" & dwp)
         ' Only tables with Status above 0 are listed, highest status first, then by name.
-        daSelectCmd(da1, da1ds, da1Conn, da1Table, "SELECT TableName, Invoice, Status FROM TableTb Where Status> 0 Order By Status DESC, TableName")
+        daSelectCmd(daTable, dsTable, connTable, tbTable, "SELECT TableName, Invoice, Status FROM TableTb Where Status> 0 Order By Status DESC, TableName")
     End Sub
     Private Sub loadMenu()
         Dim oControl As Control

@@ -81,12 +81,12 @@ Partial Public Class frmTableOrder
         Next
     End Function
 
-    Private Sub da1Read()
-        avoidDupTable(da1ds, da1Table)
-        da1.Fill(da1ds.Tables(da1Table))
+    Private Sub daTableRead()
+        avoidDupTable(dsTable, tbTable)
+        daTable.Fill(dsTable.Tables(tbTable))
 
         dgvTbl.Rows.Clear()
-        Dim i1 As Integer = da1ds.Tables(da1Table).Rows.Count
+        Dim i1 As Integer = dsTable.Tables(tbTable).Rows.Count
         If i1 < 1 Then Exit Sub
         ' Tables are laid out two per grid row. For example, 5 records give 3 rows, and the last
         ' row fills only the column-0 half because 2*2+1 = 5 is not below 5.
@@ -98,9 +98,9 @@ Partial Public Class frmTableOrder
         dgvTbl.Rows.Add(i2)
 
         For i As Integer = 0 To dgvTbl.Rows.Count - 1
-            da1ToDgvTbl(i, 0)
+            daTableToDgvTbl(i, 0)
             If i * 2 + 1 < i1 Then
-                da1ToDgvTbl(i, 3)
+                daTableToDgvTbl(i, 3)
             End If
         Next
 
@@ -413,7 +413,7 @@ Partial Public Class frmTableOrder
         changeStatusInTableDb(i, tableArray(1), False)
         tableArray(2) = i
         ' The status sits two columns right of the selected table cell, which matches the 0 and 3
-        ' offsets used in da1Read.
+        ' offsets used in daTableRead.
         dgvTbl(dgvTbl.CurrentCell.ColumnIndex + 2, dgvTbl.CurrentCell.RowIndex).Value = i
         dgvTbl.CurrentCell.Style.ForeColor = tbColor(i)
 

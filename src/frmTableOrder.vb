@@ -112,14 +112,14 @@ Partial Public Class frmTableOrder
     Private jAmount As Integer = 0
     Private sAmount As String
     '----------------------
-    Private da1ds As New DataSet
-    Private da1 As New SqlCeDataAdapter
+    Private dsTable As New DataSet
+    Private daTable As New SqlCeDataAdapter
     ''' <summary>
-    ''' da1Conn likewise stays Nothing at construction, and da1 and da1ds exist from the start with
-    ''' no connection attached.
+    ''' connTable likewise stays Nothing at construction, and daTable and dsTable exist from the
+    ''' start with no connection attached.
     ''' </summary>
-    Private da1Conn As SqlCeConnection
-    Private da1Table As String
+    Private connTable As SqlCeConnection
+    Private tbTable As String
     Private op1 As String
     Private op2 As Single
     Private iAmount, iAmount2 As Integer
@@ -138,7 +138,7 @@ Partial Public Class frmTableOrder
         sAmount = CStr(space0)
         ' The table name is a field set here rather than a Const like tbOrder, so it can be
         ' reassigned at run time.
-        da1Table = "TableTb"
+        tbTable = "TableTb"
         iAmount = 0
         iAmount2 = 0
         InitializeComponent()
