@@ -147,7 +147,7 @@ Partial Public Class frmTableOrder
             End If
             TblMenuFind(sender.tag) 'put found items in TblMenuTem
 
-            Dim jTbl, jBut As Integer, tNameLen As Integer, buName As String
+            Dim jBut As Integer, tNameLen As Integer, charPic As String
             Dim iButton As Integer
             jBut = UBound(TblMenuTem, 2) + 1
             tNameLen = Len(mName)
@@ -159,14 +159,13 @@ Partial Public Class frmTableOrder
                             ctrl.Visible = False
                         Else
                             ctrl.Visible = True
-                            jTbl = iButton
-                            ctrl.Tag = TblMenuTem(0, jTbl)
-                            buName = selfData & "\pic\menu\" & TblMenuTem(6, jTbl)
-                            CType(ctrl, Button).Text = TblMenuTem(1, jTbl)
+                            ctrl.Tag = TblMenuTem(0, iButton)
+                            charPic = selfData & "\pic\menu\" & TblMenuTem(6, iButton)
+                            CType(ctrl, Button).Text = TblMenuTem(1, iButton)
                             ' The picture shown before is released, so its file is not held.
                             If CType(ctrl, Button).Image IsNot Nothing Then CType(ctrl, Button).Image.Dispose()
-                            If My.Computer.FileSystem.FileExists(buName) Then
-                                CType(ctrl, Button).Image = Image.FromFile(buName)
+                            If My.Computer.FileSystem.FileExists(charPic) Then
+                                CType(ctrl, Button).Image = Image.FromFile(charPic)
                                 CType(ctrl, Button).Font = font1
                                 CType(ctrl, Button).TextAlign = ContentAlignment.BottomCenter
                             Else

@@ -16,19 +16,19 @@ Partial Public Class frmTableOrder
                     ' Only buttons named btG plus two characters are menu slots. The suffix is the
                     ' offset from iGroup.
                     If c1.Name.Substring(0, 3) = gName And Len(c1.Name) = n + 2 Then
-                        Dim t2 As Integer = Val(c1.Name.Substring(n))
-                        If t2 >= maxN Then
+                        Dim iButton As Integer = Val(c1.Name.Substring(n))
+                        If iButton >= maxN Then
                             c1.Visible = False
                         Else
                             c1.Visible = True
-                            Dim i As Integer = iGroup + t2
-                            c1.Tag = ModMenu.TblGroup(0, i)
-                            Dim c2 As String = ModMain.selfData & "\pic\menu\" & ModMenu.TblGroup(3, i)
-                            CType(c1, Button).Text = ModMenu.TblGroup(1, i)
+                            Dim i As Integer = iGroup + iButton
+                            c1.Tag = TblGroup(0, i)
+                            Dim charPic As String = selfData & "\pic\menu\" & TblGroup(3, i)
+                            CType(c1, Button).Text = TblGroup(1, i)
                             ' The picture shown before is released, so its file is not held.
                             If CType(c1, Button).Image IsNot Nothing Then CType(c1, Button).Image.Dispose()
-                            If My.Computer.FileSystem.FileExists(c2) Then
-                                CType(c1, Button).Image = Image.FromFile(c2)
+                            If My.Computer.FileSystem.FileExists(charPic) Then
+                                CType(c1, Button).Image = Image.FromFile(charPic)
                                 CType(c1, Button).Font = font1
                                 CType(c1, Button).TextAlign = ContentAlignment.BottomCenter
                             Else
@@ -70,10 +70,10 @@ Partial Public Class frmTableOrder
 
     Function getRowG(ByVal c1 As Object) As Boolean
         getRowG = False
-        For i As Integer = 0 To UBound(ModMenu.TblGroup, 2)
+        For i As Integer = 0 To UBound(TblGroup, 2)
             ' gCode changes only on a match. With no match it keeps its previous value and False
             ' is returned.
-            If c1.tag = ModMenu.TblGroup(0, i) Then
+            If c1.tag = TblGroup(0, i) Then
                 gCode = c1.tag
                 getRowG = True
                 Exit For
