@@ -153,7 +153,7 @@ Partial Public Class frmTableOrder
             tNameLen = Len(mName)
             For Each ctrl As Control In Me.Controls
                 If TypeOf ctrl Is Button Then
-                    If ctrl.Name.Substring(0, 3) = mName And Len(ctrl.Name) = tNameLen + 2 Then
+                    If ctrl.Name.Substring(0, tNameLen) = mName And Len(ctrl.Name) = tNameLen + 2 Then
                         iButton = CInt(Val(ctrl.Name.Substring(tNameLen)))
                         If iButton >= jBut Then
                             ctrl.Visible = False
@@ -187,7 +187,7 @@ Partial Public Class frmTableOrder
         mStr = InputBox("Set default discount %", , Val(txDiscount.Text))
         If mStr = space0 Then Exit Sub
         mDen = CSng(Val(mStr))
-        txDiscount.Text = Format(mDen, "0.00")
+        txDiscount.Text = Format(mDen, dec2)
         txDiscount.Tag = txDiscount.Text
         My.Computer.FileSystem.WriteAllText(selfData & "\db\table.dis", txDiscount.Text, False)
     End Sub

@@ -208,7 +208,7 @@ Partial Public Class frmTableOrder
 
             For Each oControl In Me.Controls
                 If TypeOf oControl Is Button Then
-                    If oControl.Name.Substring(0, 3) = mName And Len(oControl.Name) = iChild + 2 Then
+                    If oControl.Name.Substring(0, iChild) = mName And Len(oControl.Name) = iChild + 2 Then
 
                         Dim iChildAlias As Integer = Val(oControl.Name.Substring(iChild))
                         If iChildAlias >= iLast Then

@@ -15,7 +15,7 @@ Partial Public Class frmTableOrder
                 If TypeOf c1 Is Button Then
                     ' Only buttons named btG plus two characters are menu slots. The suffix is the
                     ' offset from iGroup.
-                    If c1.Name.Substring(0, 3) = gName And Len(c1.Name) = n + 2 Then
+                    If c1.Name.Substring(0, n) = gName And Len(c1.Name) = n + 2 Then
                         Dim iButton As Integer = Val(c1.Name.Substring(n))
                         If iButton >= maxN Then
                             c1.Visible = False
@@ -41,8 +41,8 @@ Partial Public Class frmTableOrder
                 End If
             Next
             gCode = btG00.Tag
-            ' Moves on by nine groups for the next call.
-            iGroup = iGroup + 9
+            ' Advancing by gLast + 1 (9) moves to the next page of groups.
+            iGroup = iGroup + gLast + 1
             iMenu = 0
             prevGroup = btG00.Text
             If btG00.Visible Then btGClick(btG00)
