@@ -6,8 +6,8 @@ Partial Public Class frmTableOrder
         jOrder = Dgv1.CurrentCell.RowIndex
         Dim mPriID As String = Dgv1.Item(8, jOrder).Value
         For jTable = 13 To Dgv1.Rows.Count - 1
-            If jTable = jOrder Or Dgv1.Item(6, jTable).Value = mLast Or Dgv1.Item(6, jTable).Value = 50 Then
-                If Dgv1.Item(8, jTable).Value = Dgv1.Item(8, jOrder).Value And Dgv1.Item(mLast, jTable).Value = Dgv1.Item(mLast, jOrder).Value Then
+            If jTable = jOrder Or Dgv1.Item(6, jTable).Value = 17 Or Dgv1.Item(6, jTable).Value = 50 Then
+                If Dgv1.Item(8, jTable).Value = Dgv1.Item(8, jOrder).Value And Dgv1.Item(17, jTable).Value = Dgv1.Item(17, jOrder).Value Then
                     mQty = CSng(Format(mQty + Dgv1.Item(0, jTable).Value, dec2))
                 End If
             End If
@@ -34,7 +34,7 @@ Partial Public Class frmTableOrder
             Next
             Dgv1.Item(13, jOrder).Value = staffArray(0) 'change to rev staff id
             Dgv1.Rows(jOrder).Height = 40 : Dgv1.Rows(jOrder).DefaultCellStyle.BackColor = colorVoid
-            Dgv1.Item(6, jOrder).Value = mLast
+            Dgv1.Item(6, jOrder).Value = 17
             Dgv1.Item(0, jOrder).Value = -1 * Val(btQty.Text)
             Dgv1.Item(7, jOrder).Value = myRnd()
             jCur = jOrder
@@ -56,7 +56,7 @@ Partial Public Class frmTableOrder
             ElseIf Dgv1.Item(0, jCur).Value < 0 Then
                 Dgv1.Rows(jCur).DefaultCellStyle.BackColor = colorVoid
                 If Dgv1.Item(6, jCur).Value < 20 Then
-                    If Dgv1.Item(6, jCur).Value <> 13 Then Dgv1.Item(6, jCur).Value = mLast
+                    If Dgv1.Item(6, jCur).Value <> 13 Then Dgv1.Item(6, jCur).Value = 17
                 ElseIf Dgv1.Item(6, jCur).Value = 20 Or Dgv1.Item(6, jCur).Value = 21 Then 'only add 23 below 20, else 23 is new
                     Dgv1.Item(6, jCur).Value = 23
                 End If

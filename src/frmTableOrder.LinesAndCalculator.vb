@@ -47,7 +47,7 @@ Partial Public Class frmTableOrder
                 Dgv1.Rows(r).DefaultCellStyle.BackColor = colorVoid
                 If Dgv1.Item(6, r).Value < 20 Then
                     ' An on-hold row (13) keeps its status when its quantity goes negative.
-                    If Dgv1.Item(6, r).Value <> 13 Then Dgv1.Item(6, r).Value = mLast
+                    If Dgv1.Item(6, r).Value <> 13 Then Dgv1.Item(6, r).Value = 17
                 ElseIf (Dgv1.Item(6, r).Value = 20 Or Dgv1.Item(6, r).Value = 21) Then
                     Dgv1.Item(6, r).Value = 23
                 End If
@@ -387,14 +387,14 @@ Partial Public Class frmTableOrder
         type = Dgv1.Item(6, row).Value
         ' Only these statuses can be edited. Others, such as 15, 25, 50 and anything below 10, are
         ' ignored.
-        If type = 10 OrElse type = 13 OrElse type = mLast OrElse type = 20 OrElse type = 21 OrElse type = 23 Then
+        If type = 10 OrElse type = 13 OrElse type = 17 OrElse type = 20 OrElse type = 21 OrElse type = 23 Then
             ' changeOrderArray must be filled before the dialog reads it.
             getDetail(row)
             frmChangeOrder.Tag = "remarkTb"
             If frmChangeOrder.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
                 Dgv1.Item(15, row).Value = changeOrderArray(3)
                 Dgv1.Item(5, row).Value = changeOrderArray(1)
-                Dgv1.Item(mLast, row).Value = changeOrderArray(2)
+                Dgv1.Item(17, row).Value = changeOrderArray(2)
                 calOrder(row)
                 calTotal(Dgv1)
                 ' Editing releases a hold: 20 or 21 becomes 23, and 13 becomes 10.
@@ -412,7 +412,7 @@ Partial Public Class frmTableOrder
 
     Private Sub getDetail(ByVal i As Integer)
         changeOrderArray(1) = Dgv1.Item(5, i).Value ' dec2
-        changeOrderArray(2) = Dgv1.Item(mLast, i).Value ' dec0
+        changeOrderArray(2) = Dgv1.Item(17, i).Value ' dec0
         changeOrderArray(3) = Dgv1.Item(15, i).Value ' remark 
         changeOrderArray(4) = Dgv1.Item(9, i).Value ' item00name
         changeOrderArray(5) = Dgv1.Item(13, i).Value

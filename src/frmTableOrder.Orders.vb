@@ -331,11 +331,10 @@ Partial Public Class frmTableOrder
         For i = 14 To Dgv1.Rows.Count - 1
             oStatus = Dgv1(6, i).Value
             Select Case oStatus
-                ' New lines carry a status from 10 to mLast. Status 13 is stored as on hold (20),
+                ' New lines carry a status from 10 to 17. Status 13 is stored as on hold (20),
                 ' and every other new status is stored as 50. Only lines at 50 go to the kitchen
-                ' slip. mLast is also the column that calOrder multiplies by the quantity, so
-                ' changing it changes both.
-                Case 10 To mLast
+                ' slip.
+                Case 10 To 17
                     If Dgv1(6, i).Value = 13 Then
                         Dgv1(6, i).Value = 20
                     Else
@@ -427,8 +426,8 @@ Partial Public Class frmTableOrder
     Private Sub calOrder(ByVal r As Integer)
         ' Column 2 is the part of the line total contained at the column-18 percent rate. For
         ' example, qty 2, rate 10 and value 11 give 2*10*11/110 = 2.00, and column 3 gets 22.00.
-        Dgv1(2, r).Value = Format(Dgv1(0, r).Value * Dgv1(18, r).Value * Dgv1(mLast, r).Value / (100 + Dgv1(18, r).Value), dec2)
-        Dgv1(3, r).Value = Format(Dgv1(mLast, r).Value * Dgv1(0, r).Value, dec2)
+        Dgv1(2, r).Value = Format(Dgv1(0, r).Value * Dgv1(18, r).Value * Dgv1(17, r).Value / (100 + Dgv1(18, r).Value), dec2)
+        Dgv1(3, r).Value = Format(Dgv1(17, r).Value * Dgv1(0, r).Value, dec2)
     End Sub
 
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
