@@ -42,13 +42,13 @@ Module ModMain
     Public kitDa As New SqlServerCe.SqlCeDataAdapter
     Public kitCon As SqlServerCe.SqlCeConnection
     Public kitTb As String = "kitTb"
-    Public C13 As String = C13
+    Public C13 As String
     Public dwp As String = ".sdf; Password =<db-password>"
     Public lenMessage As Integer = 40
 #Region "method"
 
     Public Sub gridWidth(ByVal x1 As Integer, ByVal frm As Windows.Forms.Form)  'x1 is current screen Dpi; reset the width due to dpi change
-        Dim col As Integer(), colTotal, colmax As Object, w2 As Integer
+        Dim col As Integer(), colTotal As Object, w2 As Integer
         If x1 = 0 Then x1 = dgvDpix1
         If x1 = dgvDpix2 Then Exit Sub
         For Each ctrl In frm.Controls
@@ -86,7 +86,7 @@ Module ModMain
 
 #End Region
     Function randomPass(ByVal len As Integer) As String   'for generation of password
-        Dim str As String, sb As Text.StringBuilder
+        Dim sb As Text.StringBuilder
         sb = New Text.StringBuilder
         Dim rng As New Security.Cryptography.RNGCryptoServiceProvider, rb(0) As Byte
         For i As Integer = 0 To len - 1
@@ -106,7 +106,7 @@ Module ModMain
         fm.Height = ob.top + ob.height + 50
     End Sub
     Sub itemColor(ByVal f1 As Form, ByVal f2 As String)             'color button for bar goods
-        Dim m1 As Integer = Val(f2), chk As Boolean = False
+        Dim m1 As Integer = Val(f2)
         ' Only 1 to 8 pick from myColor; anything else, non-numeric text included, gives index 0,
         ' black.
         If m1 >= 1 AndAlso m1 <= 8 Then
@@ -242,12 +242,11 @@ Module ModMain
     End Function
     Function shortenString(ByVal i As Integer, ByVal st As String, ByVal LmR As String) As String                       'shortens a string to a certain length
         Dim st1 As String    'm=center  L = left
-        Dim j As Integer, t8 As String
+        Dim j As Integer
         st1 = st
         If st.Length <= i Then Return st
-        t8 = LmR
         ' Any other LmR value returns st unchanged even when it is longer than i.
-        Select Case t8
+        Select Case LmR
             Case "L"     'left truncates
                 ' The result is "..." plus the last i - 3 characters, exactly i long; i = 10 on 12
                 ' characters keeps the last 7.
@@ -420,7 +419,6 @@ Module ModMain
         'sys down from mdimain form startup and ui codes
         Dim fname As String = hostData & "\busy\in.sy1", fName2 As String = hostData & "\busy\out.sy1", ft As String, i As Integer
         Try
-            Dim dt As Date
             If My.Computer.FileSystem.FileExists(fName2) Then
                 ft = My.Computer.FileSystem.ReadAllText(fName2)
                 ' The saved time is cut just after its first "M", as in an AM/PM time; a 24-hour
@@ -520,17 +518,16 @@ Module ModMain
         End If
     End Sub
     Function az09sPlus(ByRef st As String) As Integer   '   allow only a-z0-9; underscore /=? + @$€£¥- , . <
-        Dim i1 As Integer = -1, t1 As String
+        Dim t1 As String
         For i As Integer = 0 To Len(st) - 1
             t1 = st.Substring(i, 1)
             If AscW(t1) < 256 Then              ' ? will not be break to convert unicode chinese etc
                 ' Returns -1 at the first disallowed character below code 256; characters from 256
                 ' up, and an empty string, give 1.
-                If t1 Like "[0-9 a-zA-Z@$€£¥,./<>+_=(?)]" Or t1 = "-" Then Continue For Else Return i1
+                If t1 Like "[0-9 a-zA-Z@$€£¥,./<>+_=(?)]" Or t1 = "-" Then Continue For Else Return -1
             End If
         Next
-        i1 = 1
-        Return i1
+        Return 1
     End Function
 
     Function whiteSpace(ByVal st As String) As String  'mainly for data from reading from file

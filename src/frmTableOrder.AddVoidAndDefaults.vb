@@ -4,11 +4,10 @@ Partial Public Class frmTableOrder
     Private Function cannotVoid() As Boolean
         Dim jTable, jOrder As Integer, mQty As Single = 0
         jOrder = Dgv1.CurrentCell.RowIndex
-        Dim mPriID As String = Dgv1.Item(8, jOrder).Value
         For jTable = 13 To Dgv1.Rows.Count - 1
             If jTable = jOrder Or Dgv1.Item(6, jTable).Value = 17 Or Dgv1.Item(6, jTable).Value = 50 Then
                 If Dgv1.Item(8, jTable).Value = Dgv1.Item(8, jOrder).Value And Dgv1.Item(17, jTable).Value = Dgv1.Item(17, jOrder).Value Then
-                    mQty = CSng(Format(mQty + Dgv1.Item(0, jTable).Value, dec2))
+                    mQty = Format(mQty + Dgv1.Item(0, jTable).Value, dec2)
                 End If
             End If
         Next
@@ -70,7 +69,7 @@ Partial Public Class frmTableOrder
             End If
             Dgv1.Item(13, jCur).Value = staffArray(0) 'change to rev staff id
         End If
-        Dgv1.Item(0, jCur).Value = removeDec0(CSng(Dgv1.Item(0, jCur).Value))
+        Dgv1.Item(0, jCur).Value = removeDec0(Dgv1.Item(0, jCur).Value)
         changeRemark(jCur)
         If Dgv1.Item(6, jCur).Value = 20 Then Dgv1.Item(6, jCur).Value = 21
         calOrder(jCur)
@@ -154,7 +153,7 @@ Partial Public Class frmTableOrder
             For Each ctrl As Control In Me.Controls
                 If TypeOf ctrl Is Button Then
                     If ctrl.Name.Substring(0, tNameLen) = mName And Len(ctrl.Name) = tNameLen + 2 Then
-                        iButton = CInt(Val(ctrl.Name.Substring(tNameLen)))
+                        iButton = Val(ctrl.Name.Substring(tNameLen))
                         If iButton >= jBut Then
                             ctrl.Visible = False
                         Else
@@ -186,7 +185,7 @@ Partial Public Class frmTableOrder
         Dim mStr As String, mDen As Single
         mStr = InputBox("Set default discount %", , Val(txDiscount.Text))
         If mStr = space0 Then Exit Sub
-        mDen = CSng(Val(mStr))
+        mDen = Val(mStr)
         txDiscount.Text = Format(mDen, dec2)
         txDiscount.Tag = txDiscount.Text
         My.Computer.FileSystem.WriteAllText(selfData & "\db\table.dis", txDiscount.Text, False)
@@ -198,7 +197,7 @@ Partial Public Class frmTableOrder
 
     Private Sub lbFont_Click(sender As Object, e As EventArgs) Handles lbFont.Click
         Dim s1 As String = "0 to 8. black, blue, green, cyan, red, magenta, yellow, white, gray"
-        s1 = InputBox(s1, "Change default Item font color", CStr(0))
+        s1 = InputBox(s1, "Change default Item font color", "0")
         If s1 = space0 Then Exit Sub
         itemColor(Me, s1)
         My.Computer.FileSystem.WriteAllText(selfData & "\db\table.col", s1, False)
@@ -239,9 +238,9 @@ Partial Public Class frmTableOrder
         btConfirm.Visible = b : btConfirm2.Visible = b : btBillDrawer.Visible = b
     End Sub
     Private Sub lbItem_Click(sender As Object, e As EventArgs) Handles lbItem.Click
-        Dim s1 As String = CStr(0)
+        Dim s1 As String
         If MsgBox("Combine similar items?", MsgBoxStyle.YesNo, "Bill/Invoice") = MsgBoxResult.Yes Then s1 = "Y" Else s1 = "N"
-        sender.Text = (s1)
+        sender.Text = s1
         My.Computer.FileSystem.WriteAllText(selfData & "\db\table.bil", sender.text, False)
     End Sub
     Private Sub btConfirm2_Click(sender As Object, e As EventArgs) Handles btConfirm2.Click

@@ -158,7 +158,7 @@ Partial Public Class frmTableOrder
                     r.Item(1) = tableArray(1)
                     r.Item(2) = 1
                     r.EndEdit()
-                    Call doOrder1(daTable, dsTable, tbTable)
+                    doOrder1(daTable, dsTable, tbTable)
                     ' dgvTbl keeps each table as three adjacent cells: the name, the key at +1 and
                     ' the status at +2. These are kept in step with the saved row.
                     dgvTbl.Item(dgvTbl.CurrentCell.ColumnIndex + 2, dgvTbl.CurrentCell.RowIndex).Value = 1

@@ -135,7 +135,7 @@ Partial Public Class frmTableOrder
         ' These fields are set before InitializeComponent because WithEvents handlers attach as
         ' each control is assigned. A handler raised while the designer sets control properties
         ' can therefore already read them.
-        sAmount = CStr(space0)
+        sAmount = space0
         ' The table name is a field set here rather than a Const like tbOrder, so it can be
         ' reassigned at run time.
         tbTable = "TableTb"
