@@ -109,10 +109,7 @@ Module ModMain
         Dim m1 As Integer = Val(f2)
         ' Only 1 to 8 pick from myColor; anything else, non-numeric text included, gives index 0,
         ' black.
-        If m1 >= 1 AndAlso m1 <= 8 Then
-        Else
-            m1 = 0
-        End If
+        If m1 < 1 OrElse m1 > 8 Then m1 = 0
         For Each ctrl As Control In f1.Controls
             ' Only direct child controls are reached, not those inside panels.
             If ctrl.Name.Contains("btM") Then ctrl.ForeColor = myColor(m1)
@@ -393,7 +390,7 @@ Module ModMain
 
         ' kRnd starts between 0.1 and 0.8, leaving room for myRnd to count up by 0.0001 before it
         ' wraps.
-        kRnd = (Rnd * 0.7000000000000001) + 0.1
+        kRnd = (Rnd * 0.7) + 0.1
         ' Both folders are set equal just above, so the host branch runs.
         If hostData = selfData Then   'host
             MDIMain1.Text = MDIMain1.Text & "( Host )"

@@ -17,8 +17,7 @@ Module ModOrder
     ''' </summary>
     Public Function insertPosition(ByVal dgv As DataGridView) As Integer
         Dim i2 As Integer = -1
-        If dgv.Rows.Count < 14 Then
-        Else
+        If dgv.Rows.Count >= 14 Then
             For i2 = dgv.Rows.Count - 1 To 14 Step -1
                 If dgv.Item(6, i2).Value < 50 Then Exit For
             Next
